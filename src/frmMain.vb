@@ -249,8 +249,8 @@ Public Class frmMain
             ' If the root has any attribute at all, both NameSpace and Generated must be present.
             ' With none, the realm defaults to "L" and the timestamp is left blank.
             If nodeElement.Attributes.Count > 0 Then
-                sRealm = nodeElement.Attributes.Item("NameSpace").Value
-                sTimeStamp = nodeElement.Attributes.Item("Generated").Value
+                sRealm = nodeElement.Attributes.ItemOf("NameSpace").Value
+                sTimeStamp = nodeElement.Attributes.ItemOf("Generated").Value
             Else
                 sRealm = "L"
                 sTimeStamp = ""
@@ -275,8 +275,8 @@ Public Class frmMain
                 ' is dropped. V1="cat" with V2="" is kept.
                 If nodeElement.Attributes IsNot Nothing AndAlso nodeElement.Attributes.Count > 0 Then
 
-                    newWord.V1 = nodeElement.Attributes.Item("V1").InnerText
-                    newWord.V2 = nodeElement.Attributes.Item("V2").InnerText
+                    newWord.V1 = nodeElement.Attributes.ItemOf("V1").InnerText
+                    newWord.V2 = nodeElement.Attributes.ItemOf("V2").InnerText
 
                     If newWord.V1 <> "" Or newWord.V2 <> "" Then
                         objWordList.Add(newWord)

@@ -1,0 +1,2 @@
+Public Class frmPreview1
+End Class
