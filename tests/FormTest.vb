@@ -7,6 +7,9 @@ Public MustInherit Class FormTest
 
     Protected ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
     Protected Main As frmMain
+    ''' <summary>The title and the listed files of the last Load dialog answered.</summary>
+    Protected LoadDialogTitle As String
+    Protected LoadDialogFiles As String()
     Private ReadOnly timers As New List(Of Timer)
 
     Protected Sub New()
@@ -30,6 +33,13 @@ Public MustInherit Class FormTest
             "<Name>Animals</Name><Usage>Test</Usage><Source>Local</Source><Value1>English</Value1>" &
             "<Value2>French</Value2></DocumentInformation>" & keys & "</AmpsDictionary>")
     End Sub
+
+    Protected Function SavedEntries(ByVal fileName As String) As String()
+        Dim doc As New Xml.XmlDocument
+        doc.Load(DictionaryPath("local", fileName))
+        Return doc.SelectNodes("/AmpsDictionary/Key").Cast(Of Xml.XmlElement)().
+            Select(Function(k) k.GetAttribute("V1") & "=" & k.GetAttribute("V2")).ToArray()
+    End Function
 
     ''' <summary>Calls act with the first form of type T that is shown and fits the condition.</summary>
     Protected Sub Answer(Of T As Form)(ByVal act As Action(Of T), Optional ByVal condition As Func(Of T, Boolean) = Nothing)
@@ -65,6 +75,8 @@ Public MustInherit Class FormTest
     Protected Sub ChooseInLoadDialog(ByVal fileName As String)
         Answer(Of frmOpen)(
             Sub(d)
+                LoadDialogTitle = d.Text
+                LoadDialogFiles = d.lstFiles.Items.Cast(Of String)().ToArray()
                 If fileName Is Nothing Then
                     d.btnCancel.PerformClick()
                 Else

@@ -4,11 +4,9 @@ Public Class LoadTests
     <Fact>
     Public Sub StartListsTheLocalDictionaryAndLoadsIt()
         WriteDictionary("local", "animals.xml", "cat", "chat", "dog", "chien")
-        Dim listed As New List(Of String)
-        Answer(Of frmOpen)(Sub(d) listed.AddRange(d.lstFiles.Items.Cast(Of String)()))
         Start("animals.xml")
 
-        Assert.Equal({"animals.xml"}, listed)
+        Assert.Equal({"animals.xml"}, LoadDialogFiles)
         AssertAnimalsLoaded()
     End Sub
 
@@ -22,18 +20,16 @@ Public Class LoadTests
         Assert.False(Main.btAdd.Enabled Or Main.btDelete.Enabled Or Main.btnPreview.Enabled Or
                      Main.mnuFileSave.Enabled Or Main.iGridWords.Enabled)
 
-        Dim title As String = ""
-        Answer(Of frmOpen)(Sub(d) title = d.Text)
         ChooseInLoadDialog("animals.xml")
         Main.mnuCacheLoad.PerformClick()
 
-        Assert.Equal("Load AMPS dictionary - from cache", title)
+        Assert.Equal("Load AMPS dictionary - from cache", LoadDialogTitle)
         AssertAnimalsLoaded()
         Assert.True(Main.btAdd.Enabled And Main.mnuFileSave.Enabled And Main.iGridWords.Enabled)
     End Sub
 
     Private Sub AssertAnimalsLoaded()
-        Dim rows = Main.iGridWords.Rows.Select(Function(r) r.Cells("Value1").Value & "=" & r.Cells("Value2").Value)
+        Dim rows = Main.iGridWords.Rows.Select(Function(r) r.Cells("Value1").Text & "=" & r.Cells("Value2").Text)
         Assert.Equal({"cat=chat", "dog=chien"}, rows)
         Assert.Equal("English", Main.iGridWords.Cols("Value1").Text)
         Assert.Equal({"Animals", "Test", "Local", "2026-12-01T10:00:00"},

@@ -152,16 +152,11 @@ Namespace TenTec.Windows.iGridLib
             End Get
         End Property
 
-        ''' <summary>Hiding the current row first moves the grid off it, as the DataGridView
-        ''' refuses to hide its current row.</summary>
         Public Property Visible As Boolean
             Get
                 Return row.Visible
             End Get
             Set(ByVal value As Boolean)
-                If Not value AndAlso row.DataGridView.CurrentRow Is row Then
-                    row.DataGridView.CurrentCell = Nothing
-                End If
                 row.Visible = value
             End Set
         End Property
@@ -200,52 +195,51 @@ Namespace TenTec.Windows.iGridLib
     Public Class iGRowCollection
         Implements IEnumerable(Of iGRow)
 
-        Private ReadOnly rows As DataGridViewRowCollection
+        Private ReadOnly grid As DataGridView
 
-        Friend Sub New(ByVal rows As DataGridViewRowCollection)
-            Me.rows = rows
+        Friend Sub New(ByVal grid As DataGridView)
+            Me.grid = grid
         End Sub
 
         Public ReadOnly Property Count As Integer
             Get
-                Return rows.Count
+                Return grid.Rows.Count
             End Get
         End Property
 
         ''' <summary>A new row becomes the current row when the grid has none.</summary>
         Public Function Add() As iGRow
-            Dim row As DataGridViewRow = rows(rows.Add())
-            If row.DataGridView.CurrentRow Is Nothing Then MakeCurrent(row)
+            Dim noCurrentRow As Boolean = grid.CurrentRow Is Nothing
+            Dim row As DataGridViewRow = grid.Rows(grid.Rows.Add())
+            If noCurrentRow Then MakeCurrent(row.Index)
             Return New iGRow(row)
         End Function
 
         Public Sub AddRange(ByVal count As Integer)
-            rows.Add(count)
+            grid.Rows.Add(count)
         End Sub
 
         ''' <summary>The inserted row takes the place, and the current row, of the one at index.</summary>
         Public Sub Insert(ByVal index As Integer)
-            rows.Insert(index, 1)
-            MakeCurrent(rows(index))
+            grid.Rows.Insert(index, 1)
+            MakeCurrent(index)
         End Sub
 
         Public Sub RemoveAt(ByVal index As Integer)
-            rows.RemoveAt(index)
+            grid.Rows.RemoveAt(index)
         End Sub
 
         Public Sub Clear()
-            rows.Clear()
+            grid.Rows.Clear()
         End Sub
 
-        Private Sub MakeCurrent(ByVal row As DataGridViewRow)
-            Dim grid As DataGridView = row.DataGridView
-            Dim col As DataGridViewColumn = grid.Columns.GetFirstColumn(DataGridViewElementStates.Visible)
-            If col IsNot Nothing Then grid.CurrentCell = row.Cells(col.Index)
+        Private Sub MakeCurrent(ByVal index As Integer)
+            If grid.ColumnCount > 0 Then grid.CurrentCell = grid.Rows(index).Cells(0)
         End Sub
 
         Public Function GetEnumerator() As IEnumerator(Of iGRow) Implements IEnumerable(Of iGRow).GetEnumerator
             Dim list As New List(Of iGRow)
-            For Each row As DataGridViewRow In rows
+            For Each row As DataGridViewRow In grid.Rows
                 list.Add(New iGRow(row))
             Next
             Return list.GetEnumerator()
@@ -274,7 +268,7 @@ Namespace TenTec.Windows.iGridLib
 
         Public Sub New()
             colCollection = New iGColCollection(Me)
-            rowCollection = New iGRowCollection(MyBase.Rows)
+            rowCollection = New iGRowCollection(Me)
             AllowUserToAddRows = False
             AllowUserToDeleteRows = False
         End Sub
