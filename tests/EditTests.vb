@@ -27,7 +27,6 @@ Public Class EditTests
         Assert.Equal({False, True, False}, Main.iGridWords.Rows.Select(Function(r) r.Visible))
         Assert.Equal("3 dictionary entries, 1 shown", Main.lblStatusText.Text)
 
-        Main.txtFind.Focus()
         GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
             Invoke(Main.txtFind, {New KeyEventArgs(Keys.Escape)})
 
@@ -37,7 +36,7 @@ Public Class EditTests
 
     <Fact>
     Public Sub AddInsertsAtTheCurrentRowOrAppendsAndTypingMakesDirty()
-        Main.iGridWords.CurrentCell = Main.iGridWords.CurrentRow.DataGridView.Rows(1).Cells(0)
+        Main.iGridWords.CurrentCell = Main.iGridWords(0, 1)
         Main.btAdd.PerformClick()
         Assert.Equal("Entry Added.", Main.lblStatusText.Text)
         Assert.False(Main.bDirty)

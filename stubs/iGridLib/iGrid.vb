@@ -234,7 +234,7 @@ Namespace TenTec.Windows.iGridLib
         End Sub
 
         Private Sub MakeCurrent(ByVal index As Integer)
-            If grid.ColumnCount > 0 Then grid.CurrentCell = grid.Rows(index).Cells(0)
+            grid.CurrentCell = grid.Rows(index).Cells(0)
         End Sub
 
         Public Function GetEnumerator() As IEnumerator(Of iGRow) Implements IEnumerable(Of iGRow).GetEnumerator
@@ -253,8 +253,6 @@ Namespace TenTec.Windows.iGridLib
     Public Class iGrid
         Inherits DataGridView
 
-        Private ReadOnly colCollection As iGColCollection
-        Private ReadOnly rowCollection As iGRowCollection
         Private editValue As Object
 
         Public Event AfterCommitEdit(ByVal sender As Object, ByVal e As iGAfterCommitEditEventArgs)
@@ -267,23 +265,14 @@ Namespace TenTec.Windows.iGridLib
         Public ReadOnly Property SortObject As New List(Of String)
 
         Public Sub New()
-            colCollection = New iGColCollection(Me)
-            rowCollection = New iGRowCollection(Me)
+            Cols = New iGColCollection(Me)
+            Rows = New iGRowCollection(Me)
             AllowUserToAddRows = False
             AllowUserToDeleteRows = False
         End Sub
 
         Public ReadOnly Property Cols As iGColCollection
-            Get
-                Return colCollection
-            End Get
-        End Property
-
         Public Shadows ReadOnly Property Rows As iGRowCollection
-            Get
-                Return rowCollection
-            End Get
-        End Property
 
         Public ReadOnly Property Cells(ByVal rowIndex As Integer, ByVal colKey As String) As iGCell
             Get
