@@ -464,7 +464,7 @@ Public Class frmMain
 
     ''' <summary>
     ''' Any pending edit is cancelled before the row is removed. With no current row, the exception
-    ''' from CurRow is swallowed.
+    ''' from CurRow is swallowed and nothing is deleted or marked changed.
     ''' </summary>
     Private Sub DoDeleteWord()
 
@@ -477,7 +477,7 @@ Public Class frmMain
 
         Catch ex As Exception
             ' No deletable row selected
-
+            Exit Sub
         End Try
         bDirty = True
         lblStatusText.Text = "Entry Deleted."
@@ -665,6 +665,7 @@ Public Class frmMain
         txtGenerated.Text = ""
 
         iGridWords.Rows.Clear()
+        bDirty = False
 
         iGridWords.Cols.Item("Value1").Text = ""
         iGridWords.Cols.Item("Value2").Text = ""
@@ -699,6 +700,9 @@ Public Class frmMain
 
             LockMenus(False)
 
+        Else
+            sFileName = ""
+            LockMenus(True)
         End If
         frmNew.Dispose()
 
@@ -718,6 +722,7 @@ Public Class frmMain
         btnPreview.Enabled = unlocked
 
         mnuFileSave.Enabled = unlocked
+        mnuFileSaveReverse.Enabled = unlocked
         mnuFileSaveAs.Enabled = unlocked
 
         mnuEdit.Enabled = unlocked

@@ -34,4 +34,20 @@ Public Class NewTest
         Main.mnuFileLoad.PerformClick()
         Assert.Equal({"birds.xml"}, LoadDialogFiles)
     End Sub
+
+    <Fact>
+    Public Sub CancelledNewLeavesNothingToSaveOverTheOldDictionary()
+        WriteDictionary("local", "animals.xml", "cat", "chat")
+        Start("animals.xml")
+        Main.btDelete.PerformClick()
+        AnswerBox("Save Changes", "No")
+        Answer(Of frmNew)(Sub(d) d.btnCancel.PerformClick())
+        Main.mnuFileNew.PerformClick()
+
+        Assert.False(Main.mnuFileSave.Enabled Or Main.mnuFileSaveReverse.Enabled)
+        Assert.False(Main.bDirty)
+        Main.mnuFileSave.PerformClick()
+        Main.mnuFileSaveReverse.PerformClick()
+        Assert.Equal({"cat=chat"}, SavedEntries("animals.xml"))
+    End Sub
 End Class
