@@ -1,7 +1,7 @@
 Imports System.IO
 Imports System.Text
 Imports System.Xml
-Imports iGraphics = TenTec.Windows.iGridLib
+Imports iGridLib = TenTec.Windows.iGridLib
 
 Public Class frmMain
     Dim sDisplayLanguage As String
@@ -94,8 +94,8 @@ Public Class frmMain
         End Select
 
         With iGridWords
-            .Cols("Value1").ColHdrStyle.TextAlign = iGraphics.iGContentAlignment.MiddleCenter
-            .Cols("Value2").ColHdrStyle.TextAlign = iGraphics.iGContentAlignment.MiddleCenter
+            .Cols("Value1").ColHdrStyle.TextAlign = iGridLib.iGContentAlignment.MiddleCenter
+            .Cols("Value2").ColHdrStyle.TextAlign = iGridLib.iGContentAlignment.MiddleCenter
         End With
 
 
@@ -162,7 +162,7 @@ Public Class frmMain
                 .WriteElementString("Value2", sValue2)
             End If
             .WriteEndElement() 'Document Information
-            Dim row As iGraphics.iGRow
+            Dim row As iGridLib.iGRow
             ' Rows hidden by the search filter are still in Rows, so they are saved too, in the
             ' grid's current order.
             For Each row In iGridWords.Rows
@@ -202,22 +202,22 @@ Public Class frmMain
             .RowMode = True
         End With
 
-        Dim colValue1 As iGraphics.iGCol = iGridWords.Cols.Add()
+        Dim colValue1 As iGridLib.iGCol = iGridWords.Cols.Add()
         With colValue1
             ' These keys are how DoSave, DoQuery, PrepareList and DoSetLanguage find the columns,
             ' so they must not change.
             .Key = "Value1"
             .Text = "Value1"
             .Visible = True
-            .SortType = iGraphics.iGSortType.Text
+            .SortType = iGridLib.iGSortType.Text
         End With
 
-        Dim colValue2 As iGraphics.iGCol = iGridWords.Cols.Add()
+        Dim colValue2 As iGridLib.iGCol = iGridWords.Cols.Add()
         With colValue2
             .Key = "Value2"
             .Text = "Value2"
             .Visible = True
-            .SortType = iGraphics.iGSortType.Text
+            .SortType = iGridLib.iGSortType.Text
         End With
 
     End Sub
@@ -379,7 +379,7 @@ Public Class frmMain
         iWordCount = 0
 
 
-        For Each row As iGraphics.iGRow In iGridWords.Rows
+        For Each row As iGridLib.iGRow In iGridWords.Rows
 
             match1 = False
             bMatch = False
@@ -449,12 +449,12 @@ Public Class frmMain
         If iGridWords.CurRow Is Nothing Then
 
             iGridWords.Rows.Add()
-            iGridWords.PerformAction(iGraphics.iGActions.EditCell)
+            iGridWords.PerformAction(iGridLib.iGActions.EditCell)
 
         Else
 
             iGridWords.Rows.Insert(iGridWords.CurRow.Index)
-            iGridWords.PerformAction(iGraphics.iGActions.EditBegin)
+            iGridWords.PerformAction(iGridLib.iGActions.EditBegin)
 
         End If
 
@@ -472,7 +472,7 @@ Public Class frmMain
             Dim rowNo As Integer
             rowNo = iGridWords.CurRow.Index
 
-            iGridWords.PerformAction(iGraphics.iGActions.Cancel)
+            iGridWords.PerformAction(iGridLib.iGActions.Cancel)
             iGridWords.Rows.RemoveAt(rowNo)
 
         Catch ex As Exception
@@ -514,7 +514,7 @@ Public Class frmMain
         iGridWords.ResumeLayout()
     End Sub
 
-    Private Sub iGridWords_AfterCommitEdit(sender As System.Object, e As iGraphics.iGAfterCommitEditEventArgs) Handles iGridWords.AfterCommitEdit
+    Private Sub iGridWords_AfterCommitEdit(sender As System.Object, e As iGridLib.iGAfterCommitEditEventArgs) Handles iGridWords.AfterCommitEdit
         bDirty = True
     End Sub
 
@@ -536,7 +536,7 @@ Public Class frmMain
 
         Dim sKey1, sKey2 As String
 
-        For Each row As iGraphics.iGRow In iGridWords.Rows
+        For Each row As iGridLib.iGRow In iGridWords.Rows
             sKey1 = row.Cells("Value1").Text
             sKey2 = row.Cells("Value2").Text
             bWordOK = True
