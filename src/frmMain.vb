@@ -394,7 +394,7 @@ Public Class frmMain
                     ' A cell holding a non-String value fails the cast and counts as no match.
                     sValue = DirectCast(row.Cells("Value1").Value, String)
                     iPosition = InStr(sValue, sWord, CompareMethod.Text)
-                Catch tmrEx As Exception
+                Catch ex As Exception
                     sValue = ""
                     iPosition = 0
                 End Try
@@ -411,7 +411,7 @@ Public Class frmMain
                 Try
                     sValue = DirectCast(row.Cells("Value2").Value, String)
                     iPosition = InStr(sValue, sWord, CompareMethod.Text)
-                Catch tmrEx As Exception
+                Catch ex As Exception
                     sValue = ""
                     iPosition = 0
                 End Try
